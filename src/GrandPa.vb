@@ -130,9 +130,11 @@ Module GrandPa
         '---------------------------------------------------------------
         SyokaiCheck()
         RegCheck()
-        ' Refresh paints the splash at once because no message loop runs yet. Sleep1 then blocks
+        ' No message loop runs yet, so DoEvents lets the window system show the splash and Refresh
+        ' paints it at once. Sleep1 then blocks
         ' this thread for the 0.7 seconds the splash stays up.
         frmSplash.Show()
+        Application.DoEvents()
         frmSplash.Refresh()
         '2018/02/26 Added Start
         Dim g As New frmGrandPa
@@ -219,6 +221,26 @@ Module GrandPa
             RegFlg = RegAccess.SetReg("Software\GrandPa", "LastDateTime", sUstr)
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Registered when Y1 is the code that frmReg stores for one of RegCode(0) to RegCode(9).
+    ''' </summary>
+    Private Sub RegCheck()
+        Dim sUid As String
+        Dim sY1 As String
+        Dim i As Integer
+
+        sUid = RegAccess.GetReg("Software\GrandPa", "UID")
+        sY1 = RegAccess.GetReg("Software\GrandPa", "Y1")
+        RegMode = False
+        For i = 0 To 9
+            If sY1 = Format(100000000 - RegCode(i), "00000000") Then
+                RegMode = True
+                RegName = sUid
+                Exit Sub
+            End If
+        Next
     End Sub
 
     ''' <summary>

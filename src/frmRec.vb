@@ -10,7 +10,7 @@ Public Class frmRec
 
     Private RecWk As String
 
-    Private Declare Function mciSendString Lib "WINMM" Alias "mciSendStringA" (ByVal CMD As String, ByVal Ret As String, ByVal RETLEN As Integer, ByVal HwndBack As Integer) As Integer
+    Private Declare Function mciSendString Lib "WINMM" Alias "mciSendStringA" (ByVal CMD As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal Ret As String, ByVal RETLEN As Integer, ByVal HwndBack As Integer) As Integer
 
     '録音開始
     Private Sub cmdRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRec.Click
@@ -96,7 +96,7 @@ Public Class frmRec
         '残っている作業用サウンドファイルを削除
         Try
             ' Kill raises an error when the file is absent, and the empty Catch absorbs it.
-            Kill(MyPath & "\SoundWk.wav")
+            Kill(SoundPath & "\SoundWk.wav")
         Catch ex As Exception
             '削除できない場合、エラーを無視
         End Try

@@ -1,0 +1,8 @@
+/* Stand-in for kernel32.dll, which Mono cannot load here: Sleep only (GrandPa's Sleep1). */
+#include <unistd.h>
+
+void Sleep(int milliseconds)
+{
+    if (milliseconds > 0)
+        usleep((useconds_t)milliseconds * 1000);
+}
