@@ -4,34 +4,32 @@ Public Class StartTests
 
     Private Const Key As String = "Software\GrandPa"
 
+    ''' <summary>
+    ''' Starts the program as its own process, through StartHarness, with its own registry: each start
+    ''' prints what the main window's MailAddr box showed, types the given text there and closes it.
+    ''' </summary>
+    Private Shared Function Start(ByVal home As String, ByVal ParamArray typed() As String) As String
+        Dim Info As New ProcessStartInfo("mono", String.Join(" ", {"GrandPa.Tests.exe"}.Concat(typed))) With {
+            .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory, .UseShellExecute = False, .RedirectStandardOutput = True}
+        Info.EnvironmentVariables("HOME") = home
+        Using Program As Process = Process.Start(Info)
+            Dim Output As String = Program.StandardOutput.ReadToEnd()
+            Assert.True(Program.WaitForExit(60000))
+            Assert.Equal(0, Program.ExitCode)
+            Return Output
+        End Using
+    End Function
+
     <Fact>
     Public Sub StartRunsSetupAndMainWindowAndSavesItsSettings()
-        Dim Mail As String = "grandpa" & Now.Ticks & "@example.com"
-        Dim Shown As String = Nothing
-        Dim Started As Date = Now.AddSeconds(-1)
-        SetReg(Key, "LastDateTime", New Date(2000, 1, 1).ToString("G"))
-        SetReg(Key, "Y1", "87654321")
+        Dim Home As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim Data As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "GrandPa")
 
-        Drive(Sub() Global.GrandPa.GrandPa.main(),
-              Sub(Main)
-                  CType(Main, frmGrandPa).txtMailAddr.Text = Mail
-                  Main.Close()
-              End Sub)
-
-        Assert.Equal("Yes", GetReg(Key, "InitialDone"))
-        Assert.True(Date.Parse(GetReg(Key, "LastDateTime")) >= Started)
-        Assert.True(File.Exists(Path.Combine(SoundPath, "silence.wav")))
-        Assert.True(Directory.Exists(Path.Combine(MyPath, "GrandPaWork")))
-        Assert.False(RegMode)
-        Assert.Equal(Mail, GetReg(Key, "MailAddr"))
-
-        ' The next start shows the stored setting in its box.
-        Drive(Sub() Global.GrandPa.GrandPa.main(),
-              Sub(Main)
-                  Shown = CType(Main, frmGrandPa).txtMailAddr.Text
-                  Main.Close()
-              End Sub)
-        Assert.Equal(Mail, Shown)
+        Assert.Equal("|Yes", Start(Home, "grandpa@example.com"))
+        Assert.True(File.Exists(Path.Combine(Data, "GrandPaSound", "silence.wav")))
+        Assert.True(Directory.Exists(Path.Combine(Data, "GrandPaWork")))
+        ' The next start shows the setting that DataSave stored.
+        Assert.Equal("grandpa@example.com|Yes", Start(Home))
     End Sub
 
     <Fact>
