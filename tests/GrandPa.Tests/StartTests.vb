@@ -6,7 +6,7 @@ Public Class StartTests
 
     ''' <summary>
     ''' Starts the program as its own process, through StartHarness, with its own registry: each start
-    ''' prints what the main window's MailAddr box showed, types the given text there and closes it.
+    ''' prints what the main window showed, types the given text into MailAddr and closes it.
     ''' </summary>
     Private Shared Function Start(ByVal home As String, ByVal ParamArray typed() As String) As String
         Dim Info As New ProcessStartInfo("mono", String.Join(" ", {"GrandPa.Tests.exe"}.Concat(typed))) With {
@@ -25,11 +25,11 @@ Public Class StartTests
         Dim Home As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
         Dim Data As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "GrandPa")
 
-        Assert.Equal("|Yes", Start(Home, "grandpa@example.com"))
+        Assert.Equal("True||Yes", Start(Home, "grandpa@example.com"))
         Assert.True(File.Exists(Path.Combine(Data, "GrandPaSound", "silence.wav")))
         Assert.True(Directory.Exists(Path.Combine(Data, "GrandPaWork")))
         ' The next start shows the setting that DataSave stored.
-        Assert.Equal("grandpa@example.com|Yes", Start(Home))
+        Assert.Equal("True|grandpa@example.com|Yes", Start(Home))
     End Sub
 
     <Fact>
