@@ -10,7 +10,9 @@ Public Class frmRec
 
     Private RecWk As String
 
-    Private Declare Function mciSendString Lib "WINMM" Alias "mciSendStringA" (ByVal CMD As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal Ret As String, ByVal RETLEN As Integer, ByVal HwndBack As Integer) As Integer
+    ' Ret is passed as Nothing: as an LPStr it reaches the DLL as a null pointer, where Mono refuses
+    ' a Nothing in its default marshalling of a String in a Declare.
+    Private Declare Function mciSendString Lib "WINMM" Alias "mciSendStringA" (ByVal CMD As String, <MarshalAs(UnmanagedType.LPStr)> ByVal Ret As String, ByVal RETLEN As Integer, ByVal HwndBack As Integer) As Integer
 
     '録音開始
     Private Sub cmdRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRec.Click

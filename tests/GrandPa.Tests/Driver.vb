@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Drives the program's windows as a user would. A timer hands each window that opens on top, a
 ''' dialog or a message box, to the next step; steps nest as the windows do.

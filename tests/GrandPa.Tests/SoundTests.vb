@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class SoundTests
 
     Private Const Key As String = "Software\GrandPa"
