@@ -245,7 +245,7 @@ Module GrandPa
 
     ''' <summary>
     ''' Runs after the main window has closed. It writes each setting as the main window left it,
-    ''' empty strings included.
+    ''' empty strings included; the password is stored protected for the current user.
     ''' </summary>
     Private Sub DataSave()
         Dim WkFlg As Boolean
@@ -254,7 +254,7 @@ Module GrandPa
         WkFlg = RegAccess.SetReg("Software\GrandPa", "SMTP", SMTP)
         WkFlg = RegAccess.SetReg("Software\GrandPa", "POP3", POP3)
         WkFlg = RegAccess.SetReg("Software\GrandPa", "Acct", Acct)
-        WkFlg = RegAccess.SetReg("Software\GrandPa", "PWD", PWD)
+        WkFlg = RegAccess.SetReg("Software\GrandPa", "PWD", Convert.ToBase64String(ProtectedData.Protect(Encoding.UTF8.GetBytes(PWD), Nothing, DataProtectionScope.CurrentUser)))
         WkFlg = RegAccess.SetReg("Software\GrandPa", "ReceiveSubject", ReceiveSubject)
         WkFlg = RegAccess.SetReg("Software\GrandPa", "ReceiveContents", ReceiveContents)
         WkFlg = RegAccess.SetReg("Software\GrandPa", "ReceiveAddr", ReceiveAddr)

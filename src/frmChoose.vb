@@ -62,9 +62,8 @@ Public Class frmChoose
         Dim ExtWk As String
         Dim SoundWork As String
 
-        ' Last three characters, lowercased: for "bell.wav" (length 8) Mid starts at 6 and yields
-        ' "wav".
-        ExtWk = LCase(Mid(lstWav.SelectedItem, Len(lstWav.SelectedItem) - 2, 3))
+        ' Last three characters, lowercased: "wav" for "bell.wav", "" when no item is selected.
+        ExtWk = LCase(Strings.Right(lstWav.SelectedItem, 3))
         If Len(lstWav.SelectedItem) > 4 Then
             If ExtWk = "wav" Then
                 txtWav.Text = lstWav.SelectedItem

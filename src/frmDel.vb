@@ -17,6 +17,7 @@ Public Class frmDel
                 ' Reloads the list so the deleted file no longer shows.
                 lstWav.Refresh()
             Catch Ex As Exception
+                MsgBox(Ex.Message, MsgBoxStyle.OkOnly, "愛ショット Grand Pa!!")
                 Exit Sub
             End Try
         End If

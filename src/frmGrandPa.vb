@@ -6,6 +6,11 @@ Public Class frmGrandPa
         POP3 = GetReg("Software\GrandPa", "POP3")
         Acct = GetReg("Software\GrandPa", "Acct")
         PWD = GetReg("Software\GrandPa", "PWD")
+        Try
+            PWD = Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(PWD), Nothing, DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+            ' Nothing stored, or a password stored in plain text before DataSave protected it: kept as read.
+        End Try
         ReceiveAddr = GetReg("Software\GrandPa", "ReceiveAddr")
         ReceiveSubject = GetReg("Software\GrandPa", "ReceiveSubject")
         ReceiveContents = GetReg("Software\GrandPa", "ReceiveContents")

@@ -9,6 +9,9 @@ Public Class SoundTests
                           Sub(Dialog)
                               Dim Choose As frmChoose = CType(Dialog, frmChoose)
                               Choose.rdSelect.PerformClick()
+                              ' A double-click where no item is selected picks nothing.
+                              DoubleClickItem(Choose.lstWav, Nothing)
+                              Assert.Equal("", Choose.txtWav.Text)
                               DoubleClickItem(Choose.lstWav, "b.wav")
                               Choose.cmdOk.PerformClick()
                           End Sub)

@@ -4,7 +4,7 @@ Public Class StartTests
 
     ''' <summary>
     ''' Starts the program as its own process, through StartHarness, with its own registry: each start
-    ''' prints what the main window showed, types the given text into MailAddr and closes it.
+    ''' prints what the main window showed, types the given texts into MailAddr and PWD and closes it.
     ''' </summary>
     Private Shared Function Start(ByVal home As String, ByVal ParamArray typed() As String) As String
         Dim Info As New ProcessStartInfo("mono", String.Join(" ", {"GrandPa.Tests.exe"}.Concat(typed))) With {
@@ -23,11 +23,14 @@ Public Class StartTests
         Dim Home As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
         Dim Data As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "GrandPa")
 
-        Assert.Equal("True||Yes", Start(Home, "grandpa@example.com"))
+        Dim First As String() = Start(Home, "grandpa@example.com", "secret").Split("|"c)
+        Assert.Equal({"True", "", "", "Yes"}, First.Take(4))
+        ' The password is not stored as typed.
+        Assert.DoesNotContain("secret", First(4))
         Assert.True(File.Exists(Path.Combine(Data, "GrandPaSound", "silence.wav")))
         Assert.True(Directory.Exists(Path.Combine(Data, "GrandPaWork")))
-        ' The next start shows the setting that DataSave stored.
-        Assert.Equal("True|grandpa@example.com|Yes", Start(Home))
+        ' The next start shows the settings that DataSave stored.
+        Assert.Equal({"True", "grandpa@example.com", "secret", "Yes"}, Start(Home).Split("|"c).Take(4))
     End Sub
 
     <Fact>
