@@ -131,8 +131,7 @@ Module GrandPa
         SyokaiCheck()
         RegCheck()
         ' No message loop runs yet: DoEvents lets the window system show the splash, and Refresh
-        ' paints it at once. Sleep1 then blocks
-        ' this thread for the 0.7 seconds the splash stays up.
+        ' paints it at once. Sleep1 then blocks this thread for the 0.7 seconds the splash stays up.
         frmSplash.Show()
         Application.DoEvents()
         frmSplash.Refresh()

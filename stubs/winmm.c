@@ -1,6 +1,6 @@
 /* Stand-in for winmm.dll, the Windows sound device, which Mono cannot load here. There is no
  * sound device: sndPlaySoundA plays nothing, and mciSendStringA "records" silence as long as the
- * time between record and stop. Built as libwinmm.so and libWINMM.so. */
+ * time between record and stop. Built as libwinmm.so, to which src/App.config maps WINMM. */
 #include <stdio.h>
 #include <string.h>
 #include <time.h>
