@@ -87,7 +87,7 @@ Public Class frmRec
 
     '再生
     Private Sub cmdPlay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPlay.Click
-        SoundRtn = sndPlaySound(SoundPath & "\SoundWk.wav", 2)
+        SoundRtn = sndPlaySound(SoundPath & "\SoundWk.wav", SND_NODEFAULT)
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdClose.Click
