@@ -43,7 +43,7 @@ Module GrandPa
     '-------------------------------------------------------------------------
     Declare Function WinHelpByStr Lib "user32" Alias "WinHelpA" (ByVal hwnd As Integer, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByRef dwData As String) As Integer
 
-    Public Declare Sub Sleep1 Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     Public Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Object) As Integer
 
     Public Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Integer, ByVal hWndInsertAfter As Integer, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Integer
@@ -131,14 +131,14 @@ Module GrandPa
         SyokaiCheck()
         RegCheck()
         ' No message loop runs yet: DoEvents lets the window system show the splash, and Refresh
-        ' paints it at once. Sleep1 then blocks this thread for the 0.7 seconds the splash stays up.
+        ' paints it at once. Sleep then blocks this thread for the 0.7 seconds the splash stays up.
         frmSplash.Show()
         Application.DoEvents()
         frmSplash.Refresh()
         '2018/02/26 Added Start
         Dim g As New frmGrandPa
         '2018/02/26 Added End
-        Sleep1(700) '0.7 sec を表示
+        Sleep(700) '0.7 sec を表示
         ' The splash is closed before Application.Run, so only g drives the message loop.
         ' Application.Run returns only when g closes, and DataSave runs after that.
         frmSplash.Close()

@@ -1,4 +1,4 @@
-/* Stand-in for kernel32.dll, which Mono cannot load here: Sleep only (GrandPa's Sleep1). */
+/* Stand-in for kernel32.dll, which Mono cannot load here: Sleep only. */
 #include <unistd.h>
 
 void Sleep(int milliseconds)
