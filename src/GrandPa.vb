@@ -153,7 +153,7 @@ Module GrandPa
 
     Private Sub SyokaiCheck()
         Dim sUstr As String
-        Dim VCR As Integer
+        Dim i As Integer
         Dim RegFlg As Boolean
         'Reg CHECK
         sUstr = RegAccess.GetReg("Software\GrandPa", "InitialDone")
@@ -186,14 +186,14 @@ Module GrandPa
         sFileCount = sFiles.Length
 
         If sFileCount > 0 Then
-            For VCR = 1 To sFileCount
+            For i = 1 To sFileCount
                 ' DirectoryInfo is used here only to take the file name from the path.
-                sFileInfo = New System.IO.DirectoryInfo(sFiles(VCR - 1))
+                sFileInfo = New System.IO.DirectoryInfo(sFiles(i - 1))
                 sFileName = sFileInfo.Name
                 If Not System.IO.File.Exists(MyPath & "\GrandPaSound\" & sFileName) Then
-                    System.IO.File.Copy(sFiles(VCR - 1), MyPath & "\GrandPaSound\" & sFileName, True)
+                    System.IO.File.Copy(sFiles(i - 1), MyPath & "\GrandPaSound\" & sFileName, True)
                 End If
-            Next VCR
+            Next i
 
         End If
         '2016/06/26 Added End
